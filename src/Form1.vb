@@ -559,6 +559,7 @@ Public Class Form1
     End Sub
     Private Sub 終端変更四角() Handles RibbonButton29.Click
         Pen2.EndCap = LineCap.SquareAnchor
+        Call 線の描画(ExPictureBox1)
     End Sub
 
     Private Sub リセット() Handles RibbonButton32.Click
@@ -591,7 +592,10 @@ Public Class Form1
         ClearTextBox(Me)
     End Sub
     Public Shared Sub ClearTextBox(hParent As Control)
-
+        For Each c As Control In hParent.Controls
+            If TypeOf c Is TextBox Then c.Text = ""
+            ClearTextBox(c)
+        Next
     End Sub
 
     Private Sub ExPictureBox1_MouseDown(sender As Object, e As MouseEventArgs) Handles ExPictureBox1.MouseDown
