@@ -11,4 +11,16 @@ Public Class StartTests
                 Assert.False(f.Ribbon1.QuickAccessToolbar.Visible)
             End Sub)
     End Sub
+
+    <Fact>
+    Sub Start_WithDMAndTestSetToT_ShowsADarkRibbonAndTheToolbar()
+        Run(Sub(f)
+                Assert.Equal(RibbonTheme.Blue_Dark, f.Ribbon1.ThemeColor)
+                Assert.True(f.Ribbon1.QuickAccessToolbar.Visible)
+            End Sub,
+            Sub(s)
+                s.DM = "T"
+                s.Test = "T"
+            End Sub)
+    End Sub
 End Class

@@ -7,29 +7,49 @@ Imports System.Threading
 Friend Module UI
 
     ''' <summary>
-    ''' Runs a test on a new STA thread, with the settings at their defaults: My.Forms gives each
-    ''' thread its own Form1, so every test starts from a fresh window.
+    ''' The one thread that runs every test's window: Mono hands the background loading of a
+    ''' PictureBox back to the first thread that made a window, so all tests share that thread.
     ''' </summary>
-    Sub Run(test As Action(Of 線の描画.Form1))
-        Dim failure As Exception = Nothing
+    Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly uiThread As Thread = StartUiThread()
+
+    Private Function StartUiThread() As Thread
         Dim t As New Thread(Sub()
-                                Try
-                                    線の描画.My.MySettings.Default.Reset()
-                                    Dim f = 線の描画.My.MyProject.Forms.Form1
-                                    f.Show()
-                                    Application.DoEvents()
-                                    test(f)
-                                Catch ex As Exception
-                                    failure = ex
-                                Finally
-                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                        open.Dispose()
-                                    Next
-                                End Try
-                            End Sub)
+                                For Each a In work.GetConsumingEnumerable()
+                                    a()
+                                Next
+                            End Sub) With {.IsBackground = True}
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        t.Join()
+        Return t
+    End Function
+
+    ''' <summary>
+    ''' Runs a test on the UI thread with a new Form1 (My.Forms makes a new one once the last is
+    ''' disposed) and the settings at their defaults, or as settings sets them.
+    ''' </summary>
+    Sub Run(test As Action(Of 線の描画.Form1), Optional settings As Action(Of 線の描画.My.MySettings) = Nothing)
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim
+        work.Add(Sub()
+                     Try
+                         線の描画.My.MySettings.Default.Reset()
+                         settings?.Invoke(線の描画.My.MySettings.Default)
+                         Dim f = 線の描画.My.MyProject.Forms.Form1
+                         f.Show()
+                         Application.DoEvents()
+                         test(f)
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray
+                             open.Dispose()
+                         Next
+                         線の描画.My.MySettings.Default.Reset()
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
         If failure IsNot Nothing Then Throw New Exception(failure.ToString, failure)
     End Sub
 
@@ -59,6 +79,17 @@ Friend Module UI
     Function Find(Of T As Control)(parent As Control) As IEnumerable(Of T)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is T, {CType(c, T)}, {}).Concat(Find(Of T)(c)))
     End Function
+
+    ''' <summary>Raises a mouse event (OnMouseDown, OnMouseMove, ...) on a control as the mouse would.</summary>
+    Sub Mouse(c As Control, handler As String, button As MouseButtons, x As Integer, y As Integer)
+        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(button, 1, x, y, 0)})
+    End Sub
+
+    ''' <summary>Types a path into a file dialog of Mono's and presses its button (Open, Save).</summary>
+    Sub ChooseFile(dialog As Form, path As String, button As String)
+        Find(Of ComboBox)(dialog).Where(Function(c) c.GetType Is GetType(ComboBox)).OrderBy(Function(c) c.Top).First.Text = path
+        Press(dialog, button)
+    End Sub
 
     ''' <summary>Lets the window handle what is queued, for the given time.</summary>
     Sub Pump(Optional milliseconds As Integer = 200)
