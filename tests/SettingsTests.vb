@@ -1,0 +1,57 @@
+Public Class SettingsTests
+
+    <Fact>
+    Sub Settings_Dialog3SetsDMAndTest()
+        Run(Sub(f)
+                Answer("Dialog3", Sub(d)
+                                      Dim boxes = Find(Of CheckBox)(d).ToArray
+                                      Assert.All(boxes, Sub(b) Assert.False(b.Checked))
+                                      boxes(0).Checked = True
+                                      boxes(1).Checked = True
+                                      Press(d, "OK")
+                                  End Sub)
+                f.Button1.PerformClick()
+                Assert.Equal("T", 線の描画.My.MySettings.Default.DM)
+                Assert.Equal("T", 線の描画.My.MySettings.Default.Test)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub SettingsKept_ClosingTheWindowSavesThemForTheNextStart()
+        Run(Sub(f)
+                f.RibbonButton7.PerformClick()
+                線の描画.My.MySettings.Default.DM = "T"
+                f.Close()
+                線の描画.My.MySettings.Default.Tablet = "F"
+                線の描画.My.MySettings.Default.Reload()
+                Assert.Equal("T", 線の描画.My.MySettings.Default.Tablet)
+                Assert.Equal("T", 線の描画.My.MySettings.Default.DM)
+                Assert.Equal("F", 線の描画.My.MySettings.Default.Test)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Version_AboutBox1ShowsTheProgramsInformation()
+        Run(Sub(f)
+                Dim texts As String() = Nothing
+                Answer("AboutBox1", Sub(d)
+                                        texts = Find(Of Label)(d).Select(Function(l) l.Text).ToArray
+                                        Press(d, "OK")
+                                    End Sub)
+                f.RibbonButton1.PerformClick()
+                Assert.Equal({"FRMC", "バージョン 1.0.0.0", "Copyright © 2026", "FRMC", "路線図を描く路線図エディターです。"}, texts)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub TestButton_EmptiesEveryTextBoxInTheForm()
+        Run(Sub(f)
+                Dim inner As New Panel
+                Dim box As New TextBox With {.Text = "駅"}
+                inner.Controls.Add(box)
+                f.Panel1.Controls.Add(inner)
+                f.RibbonButton33.PerformClick()
+                Assert.Equal("", box.Text)
+            End Sub)
+    End Sub
+End Class
