@@ -82,6 +82,7 @@ Namespace Global.System.Windows.Forms
             c.ForeColor = fore
             If TypeOf c Is ToolStrip Then
                 For Each item As ToolStripItem In CType(c, ToolStrip).Items
+                    item.BackColor = back
                     item.ForeColor = fore
                 Next
             End If
