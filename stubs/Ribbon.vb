@@ -123,11 +123,7 @@ Namespace Global.System.Windows.Forms
             Controls.Add(strip)
         End Sub
 
-        ' Buttons show their image above their text, and the panel is as wide as its buttons.
-        Private Sub strip_ItemAdded(sender As Object, e As ToolStripItemEventArgs) Handles strip.ItemAdded
-            e.Item.TextImageRelation = TextImageRelation.ImageAboveText
-        End Sub
-
+        ' The panel is as wide as its row of buttons.
         Private Sub strip_SizeChanged(sender As Object, e As EventArgs) Handles strip.SizeChanged
             Width = strip.Width + 6
         End Sub
