@@ -40,7 +40,7 @@ Public Class BackgroundTests
                 Dim path = ImageFile(300, 200)
                 Answer("Dialog5", Sub(d)
                                       Dim data As New DataObject(DataFormats.FileDrop, {path})
-                                      GetType(Form).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+                                      Raise(d, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
                                   End Sub)
                 WaitForBackground(f, AddressOf f.RibbonButton23.PerformClick)
                 Assert.Equal(New Size(300, 200), f.PictureBox2.Image.Size)

@@ -9,7 +9,7 @@ Public Class LineTests
         Run(Sub(f)
                 Answer("DialogForm", Sub(d)
                                          Dim swatch = Find(Of Control)(d).Where(Function(c) c.GetType.Name = "SmallColorControl").OrderBy(Function(c) c.Top).First
-                                         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(swatch, {EventArgs.Empty})
+                                         Raise(swatch, "OnClick", EventArgs.Empty)
                                          Press(d, "OK")
                                      End Sub)
                 f.RibbonColorChooser1.PerformClick()

@@ -82,7 +82,12 @@ Friend Module UI
 
     ''' <summary>Raises a mouse event (OnMouseDown, OnMouseMove, ...) on a control as the mouse would.</summary>
     Sub Mouse(c As Control, handler As String, button As MouseButtons, x As Integer, y As Integer)
-        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(button, 1, x, y, 0)})
+        Raise(c, handler, New MouseEventArgs(button, 1, x, y, 0))
+    End Sub
+
+    ''' <summary>Raises an event (OnClick, OnDragDrop, ...) on a control through its On... method.</summary>
+    Sub Raise(c As Control, handler As String, args As EventArgs)
+        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
     End Sub
 
     ''' <summary>Types a path into a file dialog of Mono's and presses its button (Open, Save).</summary>

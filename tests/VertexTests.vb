@@ -4,6 +4,12 @@ Public Class VertexTests
         Return f.ExPictureBox1.Controls.OfType(Of Label).ToArray
     End Function
 
+    ''' <summary>Right-clicks the layer at (x, y) and chooses 頂点の追加.</summary>
+    Private Shared Sub AddVertexAt(f As 線の描画.Form1, x As Integer, y As Integer)
+        Mouse(f.ExPictureBox1, "OnMouseDown", MouseButtons.Right, x, y)
+        f.ToolStripMenuItem頂点の追加.PerformClick()
+    End Sub
+
     <Fact>
     Sub ShowAndHide_BuildAndRemoveAHandlePerVertex_AndEnableEachOther()
         Run(Sub(f)
@@ -35,8 +41,7 @@ Public Class VertexTests
     <Fact>
     Sub AddAVertex_InsertsItAfterTheSegmentWhoseBoxHoldsTheRightClick()
         Run(Sub(f)
-                Mouse(f.ExPictureBox1, "OnMouseDown", MouseButtons.Right, 60, 25)
-                f.ToolStripMenuItem頂点の追加.PerformClick()
+                AddVertexAt(f, 60, 25)
                 Assert.Equal(New Point(60, 25), f.ExPictureBox1.PointN(1))
                 Assert.Equal(5, VertexHandles(f).Length)
             End Sub)
@@ -45,14 +50,11 @@ Public Class VertexTests
     <Fact>
     Sub AddAVertex_TakesTheFirstBoxThatHoldsTheClick_AndNoneOutsideEveryBox()
         Run(Sub(f)
-                Mouse(f.ExPictureBox1, "OnMouseDown", MouseButtons.Right, 120, 80)
-                f.ToolStripMenuItem頂点の追加.PerformClick()
+                AddVertexAt(f, 120, 80)
                 Assert.Equal(New Point(120, 80), f.ExPictureBox1.PointN(2))
-                Mouse(f.ExPictureBox1, "OnMouseDown", MouseButtons.Right, 100, 40)
-                f.ToolStripMenuItem頂点の追加.PerformClick()
+                AddVertexAt(f, 100, 40)
                 Assert.Equal(New Point(100, 40), f.ExPictureBox1.PointN(1))
-                Mouse(f.ExPictureBox1, "OnMouseDown", MouseButtons.Right, 300, 300)
-                f.ToolStripMenuItem頂点の追加.PerformClick()
+                AddVertexAt(f, 300, 300)
                 Assert.Equal(6, f.ExPictureBox1.PointN.Count)
             End Sub)
     End Sub
@@ -76,8 +78,7 @@ Public Class VertexTests
     <Fact>
     Sub Reset_BringsBackTheFourStartingVertices()
         Run(Sub(f)
-                Mouse(f.ExPictureBox1, "OnMouseDown", MouseButtons.Right, 60, 25)
-                f.ToolStripMenuItem頂点の追加.PerformClick()
+                AddVertexAt(f, 60, 25)
                 f.RibbonButton32.PerformClick()
                 Assert.Equal({New Point(10, 10), New Point(150, 40), New Point(80, 100), New Point(100, 150)}, f.ExPictureBox1.PointN)
                 Assert.Equal(4, VertexHandles(f).Length)
