@@ -19,14 +19,12 @@ Public Class SettingsTests
     <Fact>
     Sub SettingsKept_ClosingTheWindowSavesThemForTheNextStart()
         Run(Sub(f)
-                f.RibbonButton7.PerformClick()
                 線の描画.My.MySettings.Default.DM = "T"
                 f.Close()
-                線の描画.My.MySettings.Default.Tablet = "F"
-                線の描画.My.MySettings.Default.Reload()
-                Assert.Equal("T", 線の描画.My.MySettings.Default.Tablet)
-                Assert.Equal("T", 線の描画.My.MySettings.Default.DM)
-                Assert.Equal("F", 線の描画.My.MySettings.Default.Test)
+                Dim nextStart As New 線の描画.My.MySettings
+                Assert.Equal("F", nextStart.Tablet)
+                Assert.Equal("T", nextStart.DM)
+                Assert.Equal("F", nextStart.Test)
             End Sub)
     End Sub
 

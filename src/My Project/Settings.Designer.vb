@@ -12,6 +12,15 @@ Namespace My
             End Get
         End Property
 
+        'Mono saves a setting that still holds its default as an empty value; one that has been
+        'assigned, even its own value, is saved as it is.
+        Public Overrides Sub Save()
+            For Each p As Global.System.Configuration.SettingsProperty In Properties
+                Me(p.Name) = Me(p.Name)
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(),
          Global.System.Configuration.DefaultSettingValueAttribute("F")>
         Public Property Tablet() As String
