@@ -1,8 +1,9 @@
 ' Stand-in for the WinForms ribbon library that Form1 uses, which no package registry serves here.
 ' Written from Form1's calls alone and built on standard controls: the quick access toolbar is a
-' ToolStrip above a TabControl; each RibbonTab is a TabPage whose RibbonPanels are GroupBoxes, each
-' holding a ToolStrip of RibbonButtons (ToolStripMenuItems, so Click, Enabled, PerformClick and the
-' drop-down items are WinForms' own).
+' ToolStrip under a TabControl, its items wrapping onto a new row rather than into an overflow menu
+' (which Mono doesn't open), clear of Form1's 設定(&O) button at the top right; each RibbonTab is a
+' TabPage whose RibbonPanels are GroupBoxes, each holding a ToolStrip of RibbonButtons
+' (ToolStripMenuItems, so Click, Enabled, PerformClick and the drop-down items are WinForms' own).
 Namespace Global.System.Windows.Forms
 
     Public Enum RibbonTheme
@@ -49,7 +50,7 @@ Namespace Global.System.Windows.Forms
             Controls.Add(QuickAccessToolbar)
         End Sub
 
-        Public ReadOnly Property QuickAccessToolbar As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .RenderMode = ToolStripRenderMode.System}
+        Public ReadOnly Property QuickAccessToolbar As New ToolStrip With {.Dock = DockStyle.Bottom, .LayoutStyle = ToolStripLayoutStyle.Flow, .GripStyle = ToolStripGripStyle.Hidden, .RenderMode = ToolStripRenderMode.System}
 
         Public ReadOnly Property Tabs As TabControl.TabPageCollection
             Get

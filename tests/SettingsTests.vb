@@ -48,8 +48,14 @@ Public Class SettingsTests
                 Dim box As New TextBox With {.Text = "駅"}
                 inner.Controls.Add(box)
                 f.Panel1.Controls.Add(inner)
-                f.RibbonButton33.PerformClick()
+                Dim toolbar = f.RibbonButton33.Owner
+                Dim bounds = f.RibbonButton33.Bounds
+                Assert.True(f.RibbonButton33.Visible AndAlso Not f.RibbonButton33.IsOnOverflow)
+                Assert.False(toolbar.RectangleToScreen(bounds).IntersectsWith(f.Button1.RectangleToScreen(f.Button1.ClientRectangle)))
+                Mouse(toolbar, "OnMouseMove", MouseButtons.None, bounds.X + 5, bounds.Y + 5)
+                Mouse(toolbar, "OnMouseDown", MouseButtons.Left, bounds.X + 5, bounds.Y + 5)
+                Mouse(toolbar, "OnMouseUp", MouseButtons.Left, bounds.X + 5, bounds.Y + 5)
                 Assert.Equal("", box.Text)
-            End Sub)
+            End Sub, Sub(s) s.Test = "T")
     End Sub
 End Class
