@@ -100,7 +100,8 @@ Public Class Form1
         Dim z As Object = l.Tag
         ' Each vertex label's Tag holds its index into PointN, set in 頂点の初期化, so the dragged label
         ' moves exactly that vertex and the labels must be rebuilt whenever PointN is reordered.
-        ExPictureBox1.PointN(z) = p
+        ' The label stands 5 pixels up and left of its vertex, as 頂点の初期化 places it.
+        ExPictureBox1.PointN(z) = p + New Point(5, 5)
         Dim SMapTable As Point() = ExPictureBox1.PointN.ToArray()
         Buf_G.SmoothingMode = SmoothingMode.AntiAlias  '滑らかな描画（これを設定しても遅くならない）
         Buf_G.DrawLines(Pen2, SMapTable)
@@ -319,8 +320,12 @@ Public Class Form1
     Private Sub キャプチャーアプリの起動() Handles RibbonButton4.Click
         MsgBox("外部アプリに移行します", vbInformation, "※この後アプリが出なかったら無理です")
         ' sysnative lets a 32-bit process on 64-bit Windows reach the real System32. Process.Start
-        ' throws if the file is not there.
-        Process.Start("C:\Windows\sysnative\SnippingTool.exe")
+        ' throws if the file is not there, as in a 64-bit process, and the message tells why.
+        Try
+            Process.Start("C:\Windows\sysnative\SnippingTool.exe")
+        Catch ex As Win32Exception
+            MsgBox(ex.Message, vbCritical)
+        End Try
 
     End Sub
     Private Sub 点表示() Handles RibbonButton5.Click
@@ -604,7 +609,8 @@ Public Class Form1
         pnt = New Point(e.X, e.Y)
 
         'マウスの座標をスクリーン座標に
-        pnt = ExPictureBox1.PointToScreen(pnt)
+        ' Less the panel's scroll position (0 or negative), so a drag goes on from where it stands.
+        pnt = ExPictureBox1.PointToScreen(pnt) - New Size(Panel1.AutoScrollPosition)
 
         'マウスボタンが押されていることを保持
         bFlag = True

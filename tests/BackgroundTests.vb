@@ -86,7 +86,7 @@ Public Class BackgroundTests
     End Sub
 
     <Fact>
-    Sub Capture_AfterItsMessage_StartsTheCaptureTool()
+    Sub Capture_AfterItsMessage_StartsTheCaptureTool_OrSaysWhyNot()
         Run(Sub(f)
                 File.Delete("SnippingTool.log")
                 Dim message = Answer("MessageBoxForm", Sub(m) m.Close())
@@ -97,6 +97,19 @@ Public Class BackgroundTests
                 Next
                 Assert.Equal("外部アプリに移行します", message.Single)
                 Assert.True(File.Exists("SnippingTool.log"))
+                Dim tool = "/Windows/sysnative/SnippingTool.exe"
+                File.Move(tool, tool & ".away")
+                Try
+                    Dim why As List(Of String) = Nothing
+                    Answer("MessageBoxForm", Sub(m)
+                                                 why = Answer("MessageBoxForm", Sub(m2) m2.Close())
+                                                 m.Close()
+                                             End Sub)
+                    f.RibbonButton4.PerformClick()
+                    Assert.Single(why)
+                Finally
+                    File.Move(tool & ".away", tool)
+                End Try
             End Sub)
     End Sub
 End Class

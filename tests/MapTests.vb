@@ -57,6 +57,9 @@ Public Class MapTests
                 Mouse(f.ExPictureBox1, "OnMouseMove", MouseButtons.Left, 350, 260)
                 Mouse(f.ExPictureBox1, "OnMouseUp", MouseButtons.Left, 350, 260)
                 Assert.Equal(New Point(-50, -40), f.Panel1.AutoScrollPosition)
+                Mouse(f.ExPictureBox1, "OnMouseDown", MouseButtons.Left, 400, 300)
+                Mouse(f.ExPictureBox1, "OnMouseMove", MouseButtons.Left, 370, 280)
+                Assert.Equal(New Point(-80, -60), f.Panel1.AutoScrollPosition)
             End Sub)
     End Sub
 End Class

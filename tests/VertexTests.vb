@@ -33,8 +33,11 @@ Public Class VertexTests
                 Mouse(handle, "OnMouseDown", MouseButtons.Left, 5, 5)
                 Mouse(handle, "OnMouseMove", MouseButtons.Left, 205, 5)
                 Assert.Equal(New Point(295, 145), handle.Location)
-                Assert.Equal(New Point(295, 145), f.ExPictureBox1.PointN(3))
-                Assert.True(New Bitmap(f.ExPictureBox1.Image).GetPixel(200, 125).A > 0)
+                Assert.Equal(New Point(300, 150), f.ExPictureBox1.PointN(3))
+                Assert.True(New Bitmap(f.ExPictureBox1.Image).GetPixel(200, 127).A > 0)
+                f.RibbonButton6.PerformClick()
+                f.RibbonButton5.PerformClick()
+                Assert.Equal(New Point(295, 145), VertexHandles(f)(3).Location)
             End Sub)
     End Sub
 
