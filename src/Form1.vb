@@ -105,6 +105,7 @@ Public Class Form1
         Dim SMapTable As Point() = ExPictureBox1.PointN.ToArray()
         Buf_G.SmoothingMode = SmoothingMode.AntiAlias  '滑らかな描画（これを設定しても遅くならない）
         Buf_G.DrawLines(Pen2, SMapTable)
+        Buf_G.Dispose()
         ExPictureBox1.Image = iBmp
         GC.Collect(GC.MaxGeneration) 'ガベージコレクション
     End Sub
@@ -152,6 +153,7 @@ Public Class Form1
         Next
         Call Refresh()
         頂点の初期化(focusPic)
+        Call 線の描画(focusPic)
     End Sub
     Private Sub 頂点すべてを削除(ByVal iPic As exPictureBox)
 
@@ -578,10 +580,12 @@ Public Class Form1
             .Add(New Point(100, 150))
         End With
         頂点の初期化(ExPictureBox1)
+        RemoveHandler ExPictureBox1.MouseDown, AddressOf クリックした位置で右クリックメニューの有無
         AddHandler ExPictureBox1.MouseDown, New MouseEventHandler(AddressOf クリックした位置で右クリックメニューの有無)
         Dim SMapTable As Point() = ExPictureBox1.PointN.ToArray()
         Buf_G.SmoothingMode = SmoothingMode.AntiAlias  '滑らかな描画（これを設定しても遅くならない）
         Buf_G.DrawLines(Pen2, SMapTable)
+        Buf_G.Dispose()
         ExPictureBox1.Image = iBmp
 
     End Sub
