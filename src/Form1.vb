@@ -131,18 +131,18 @@ Public Class Form1
         ' mousePoint was stored by the overlay's MouseDown, so it is in overlay coordinates, the
         ' same space as PointN.
         Dim mp As New Point(mousePoint) '右クリックした位置データを取得
-        Dim k3 As List(Of Point) = focusPic.PointN '読み込み
+        Dim points As List(Of Point) = focusPic.PointN '読み込み
         ' Each segment is tested by its bounding box, and the new vertex is inserted after the
         ' first segment whose box holds the click. For segment (10,10)-(150,40), a click at
         ' (60,25) lies inside X 10..150 and Y 10..40, so it is inserted at index 1. With fewer
         ' than two points the loop does not run.
-        For i As Long = 0 To k3.Count - 2
+        For i As Long = 0 To points.Count - 2
             Dim minX, maxX, minY, maxY As Long
 
-            minX = Math.Min(k3(i).X, k3(i + 1).X)
-            maxX = Math.Max(k3(i).X, k3(i + 1).X)
-            minY = Math.Min(k3(i).Y, k3(i + 1).Y)
-            maxY = Math.Max(k3(i).Y, k3(i + 1).Y)
+            minX = Math.Min(points(i).X, points(i + 1).X)
+            maxX = Math.Max(points(i).X, points(i + 1).X)
+            minY = Math.Min(points(i).Y, points(i + 1).Y)
+            maxY = Math.Max(points(i).Y, points(i + 1).Y)
             '線をクリックしたらの場所の追加
             If minX <= mp.X AndAlso mp.X <= maxX Then
                 If minY <= mp.Y AndAlso mp.Y <= maxY Then
@@ -243,7 +243,7 @@ Public Class Form1
             r.Dispose()
         Next
     End Sub
-    Private Sub ラベルのマウスダウン(ByVal sendar As Object, ByVal e As MouseEventArgs)
+    Private Sub ラベルのマウスダウン(ByVal sender As Object, ByVal e As MouseEventArgs)
 
         If e.Button <> MouseButtons.Left Then Return
 
@@ -251,10 +251,10 @@ Public Class Form1
         startY = e.Y
 
     End Sub
-    Private Sub ラベルのマウスムゥーブ(ByVal sendar As Object, ByVal e As MouseEventArgs)
+    Private Sub ラベルのマウスムーブ(ByVal sender As Object, ByVal e As MouseEventArgs)
         If e.Button <> MouseButtons.Left Then Return
 
-        With CType(sendar, Control)
+        With CType(sender, Control)
             ' startX/startY come from MouseDown, so each move shifts the control by the cursor's
             ' offset from the grab point.
             .Left += e.X - startX
@@ -294,7 +294,7 @@ Public Class Form1
         NewLabel.BackColor = Color.Transparent
         NewLabel.ContextMenuStrip = ContextMenuStrip3
         AddHandler NewLabel.MouseDown, New MouseEventHandler(AddressOf ラベルのマウスダウン)
-        AddHandler NewLabel.MouseMove, New MouseEventHandler(AddressOf ラベルのマウスムゥーブ)
+        AddHandler NewLabel.MouseMove, New MouseEventHandler(AddressOf ラベルのマウスムーブ)
         AddHandler NewLabel.MouseUp, New MouseEventHandler(AddressOf ラベルのマウスアップ)
         NewLabel.BringToFront()
         ' The font family comes from whatever text is in the combo box, at 18 points bold.
@@ -377,7 +377,7 @@ Public Class Form1
         Simage.Image = My.Resources.Resources.円
         Simage.BackColor = Color.Transparent
         AddHandler Simage.MouseDown, New MouseEventHandler(AddressOf ラベルのマウスダウン)
-        AddHandler Simage.MouseMove, New MouseEventHandler(AddressOf ラベルのマウスムゥーブ)
+        AddHandler Simage.MouseMove, New MouseEventHandler(AddressOf ラベルのマウスムーブ)
         AddHandler Simage.MouseUp, New MouseEventHandler(AddressOf ラベルのマウスアップ)
         Simage.BringToFront()
         Simage.SizeMode = PictureBoxSizeMode.AutoSize
@@ -395,7 +395,7 @@ Public Class Form1
         ' Both images must already exist, or the Bitmap constructor throws before the dialog is
         ' shown.
         Dim bgFact As New Bitmap(PictureBox2.Image)
-        Dim bgTransrant As New Bitmap(ExPictureBox1.Image)
+        Dim bgTransparent As New Bitmap(ExPictureBox1.Image)
         Dim bmp As New Bitmap(bgFact)
         Dim g As Graphics = Graphics.FromImage(bmp)
         MsgBox("駅印と駅名は画像上に保存されませんので「キャプチャー」をご利用ください。",
@@ -417,7 +417,7 @@ Public Class Form1
             Exit Sub
         End If
         '写す位置
-        g.DrawImage(bgTransrant, bmp.Width - bgTransrant.Width, bmp.Height - bgTransrant.Height, bgTransrant.Width, bgTransrant.Height)
+        g.DrawImage(bgTransparent, bmp.Width - bgTransparent.Width, bmp.Height - bgTransparent.Height, bgTransparent.Width, bgTransparent.Height)
         bmp.Save(bldSave.FileName)
 
 
