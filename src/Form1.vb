@@ -30,9 +30,8 @@ Public Class Form1
         PictureBox1.Image = iBmp  '挿入画像をPictureBox1に設定
         ExPictureBox1.Image = iBmp
         ExPictureBox1.BackColor = Color.Transparent
-        Dim buf As String = "(10,10)_(150,40)_(80,100)_(100,150)"
         ' Flat x,y pairs, parsed two fields at a time by 点表示.
-        buf = "10,10,150,40,80,100,100,150"
+        Dim buf As String = "10,10,150,40,80,100,100,150"
         PictureBox1.Tag = buf
         With ExPictureBox1.PointN
             .Add(New Point(10, 10))
@@ -79,7 +78,7 @@ Public Class Form1
     End Sub
     Private Sub マウスダウンドラッグ開始(ByVal sender As Object, ByVal e As MouseEventArgs)
 
-        startP = New Point(e.Location)
+        startP = e.Location
 
     End Sub
     Private Sub マウスムーブドラッグ中(ByVal sender As Object, ByVal e As MouseEventArgs)
@@ -130,7 +129,7 @@ Public Class Form1
 
         ' mousePoint was stored by the overlay's MouseDown, so it is in overlay coordinates, the
         ' same space as PointN.
-        Dim mp As New Point(mousePoint) '右クリックした位置データを取得
+        Dim mp As Point = mousePoint '右クリックした位置データを取得
         Dim points As List(Of Point) = focusPic.PointN '読み込み
         ' Each segment is tested by its bounding box, and the new vertex is inserted after the
         ' first segment whose box holds the click. For segment (10,10)-(150,40), a click at
@@ -503,7 +502,7 @@ Public Class Form1
     Public Sub 透明度()
         ' FromArgb keeps the RGB values and replaces only the alpha, so 128 gives a
         ' half-transparent line of the same colour. TrackBar values outside 0–255 throw.
-        Pen2.Color = Color.FromArgb(CInt(Dialog6.TrackBar1.Value.ToString), Pen2.Color)
+        Pen2.Color = Color.FromArgb(Dialog6.TrackBar1.Value, Pen2.Color)
         Call 線の描画(ExPictureBox1)
     End Sub
     Private Sub PictureBox2_MouseClick(sender As Object, e As MouseEventArgs) Handles PictureBox2.MouseClick
